@@ -1,0 +1,3 @@
+Public Class splOpen
+
+End Class
