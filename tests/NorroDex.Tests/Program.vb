@@ -1,0 +1,54 @@
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts NorroDex through its own entry point on a thread of its own, as the program starts, and
+''' runs the tests' steps on that thread.
+''' </summary>
+Friend Module Program
+
+    Private form As frmMain
+
+    ''' <summary>The main form as the start made it, started again if Exit closed it.</summary>
+    Friend ReadOnly Property Main As frmMain
+        Get
+            If form Is Nothing OrElse form.IsDisposed Then
+                Dim stubs As String = IO.Path.GetFullPath(AppDomain.CurrentDomain.BaseDirectory & "../../../../../stubs")
+                Environment.SetEnvironmentVariable("PATH", stubs & "/bin:" & Environment.GetEnvironmentVariable("PATH"))
+                Dim start As New Thread(Sub() Global.NorroDex.My.MyApplication.Main(New String() {}))
+                start.SetApartmentState(ApartmentState.STA)
+                start.IsBackground = True
+                start.Start()
+                WaitFor(Function() Application.OpenForms.OfType(Of frmMain)().Any(Function(f) f.NotifyIcon1.Text = "NorroDex"))
+                form = Application.OpenForms.OfType(Of frmMain)().First()
+            End If
+            Return form
+        End Get
+    End Property
+
+    ''' <summary>Runs a step on the form's thread and returns what it gives.</summary>
+    Friend Function Ui(Of T)(work As Func(Of T)) As T
+        Return CType(Main.Invoke(work), T)
+    End Function
+
+    Friend Sub Ui(work As Action)
+        Main.Invoke(work)
+    End Sub
+
+    ''' <summary>Calls one of a form's own event handlers on the form's thread.</summary>
+    Friend Sub Fire(handler As String, Optional e As EventArgs = Nothing, Optional target As Object = Nothing)
+        target = If(target, Main)
+        Dim method As MethodInfo = target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Ui(Sub() method.Invoke(target, {target, If(e, EventArgs.Empty)}))
+    End Sub
+
+    Friend Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30)
+        Dim limit As Date = Now.AddSeconds(seconds)
+        Do Until condition()
+            If Now > limit Then Throw New TimeoutException()
+            Thread.Sleep(50)
+        Loop
+    End Sub
+
+End Module
