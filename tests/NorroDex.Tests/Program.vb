@@ -27,6 +27,17 @@ Friend Module Program
         End Get
     End Property
 
+    ''' <summary>Ends the running program through the tray's Exit, so that Main starts it anew.</summary>
+    Friend Sub Restart()
+        If form IsNot Nothing AndAlso Not form.IsDisposed Then
+            Fire("ExitToolStripMenuItem_Click")
+            WaitFor(Function() form.IsDisposed)
+        End If
+    End Sub
+
+    ''' <summary>The program's own settings.</summary>
+    Friend ReadOnly Property Settings As Global.NorroDex.My.MySettings = Global.NorroDex.My.MySettings.Default
+
     ''' <summary>Runs a step on the form's thread and returns what it gives.</summary>
     Friend Function Ui(Of T)(work As Func(Of T)) As T
         Return CType(Main.Invoke(work), T)

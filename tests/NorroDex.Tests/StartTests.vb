@@ -2,6 +2,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartLoadsMainFormToItsEnd()
+        Restart()
         Ui(Sub()
                Assert.Equal("Please Press Begin", Main.status.Text)
                Assert.Equal("NorroDex", Main.NotifyIcon1.Text)
