@@ -167,8 +167,10 @@ Namespace DevComponents.Editors
     Public Class IntegerInput
         Inherits NumericUpDown
 
+        ''' <summary>Typed text counts once it is read.</summary>
         Public Shadows Property Value As Integer
             Get
+                ValidateEditText()
                 Return CInt(MyBase.Value)
             End Get
             Set(value As Integer)
