@@ -526,7 +526,6 @@ Partial Class frmMain
         Me.PerformanceCounterRamXP.CounterName = "% Committed Bytes In Use"
         Me.NotifyIcon1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.NotifyIcon1.Icon = CType(resources.GetObject("NotifyIcon1.Icon"), System.Drawing.Icon)
-        Me.NotifyIcon1.Text = "NorroDex"
         Me.ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Me.OpenNorroDexToolStripMenuItem, Me.ToolStripSeparator1, Me.WhatsNewToolStripMenuItem, Me.ToolStripSeparator2, Me.CheckForUpdatesToolStripMenuItem, Me.ToolStripSeparator3, Me.ExitToolStripMenuItem})
         Me.OpenNorroDexToolStripMenuItem.Text = "Open NorroDex"
         Me.WhatsNewToolStripMenuItem.Text = "Clear Launcher Cache"
