@@ -47,12 +47,28 @@ Friend Module Program
         Main.Invoke(work)
     End Sub
 
+    ''' <summary>Shows the main form on one of its tabs, as a user sees it.</summary>
+    Friend Sub ShowTab(tab As Func(Of DevComponents.DotNetBar.SuperTabItem))
+        Ui(Sub()
+               Main.Show()
+               Main.SuperTabControl1.SelectedTab = tab()
+           End Sub)
+    End Sub
+
     ''' <summary>Calls one of a form's own event handlers on the form's thread.</summary>
     Friend Sub Fire(handler As String, Optional e As EventArgs = Nothing, Optional target As Object = Nothing)
         target = If(target, Main)
         Dim method As MethodInfo = target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
         Ui(Sub() method.Invoke(target, {target, If(e, EventArgs.Empty)}))
     End Sub
+
+    ''' <summary>Calls a handler that shows a dialog and waits for the dialog.</summary>
+    Friend Function OpenDialog(Of T As Form)(handler As String) As T
+        Main.BeginInvoke(Sub() Fire(handler))
+        Dim shown As Func(Of T, Boolean) = Function(f) f IsNot form AndAlso f.Visible
+        WaitFor(Function() Ui(Function() Application.OpenForms.OfType(Of T)().Any(shown)))
+        Return Ui(Function() Application.OpenForms.OfType(Of T)().Last(shown))
+    End Function
 
     Friend Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30)
         Dim limit As Date = Now.AddSeconds(seconds)

@@ -5,10 +5,7 @@ Public Class ShutdownTests
 
     Public Sub New()
         Environment.SetEnvironmentVariable("NORRODEX_COMMAND_LOG", log)
-        Ui(Sub()
-               Main.Show()
-               Main.SuperTabControl1.SelectedTab = Main.SuperTabItem6
-           End Sub)
+        ShowTab(Function() Main.SuperTabItem6)
     End Sub
 
     Private Shared Function Notification() As frmNotif
@@ -52,9 +49,8 @@ Public Class ShutdownTests
                Main.fbdpcshutdown.SelectedPath = watched
                Main.SuperTabControl1.SelectedTab = Main.SuperTabItem1
            End Sub)
-        Main.BeginInvoke(Sub() Fire("ButtonX5_Click"))
-        WaitFor(Function() Ui(Function() Application.OpenForms.Count) > 1)
-        Ui(Sub() Application.OpenForms(Application.OpenForms.Count - 1).AcceptButton.PerformClick())
+        Dim browser As Form = OpenDialog(Of Form)("ButtonX5_Click")
+        Ui(Sub() browser.AcceptButton.PerformClick())
         WaitFor(Function() Ui(Function() Main.ButtonX5.Text) = "Cancel")
         Assert.Equal(watched, Ui(Function() Main.fswMonitor.Path))
         Assert.Equal("Monitoring Directory...", Ui(Function() Main.LabelX45.Text))
