@@ -10,16 +10,25 @@ Friend Module Program
 
     Private form As frmMain
 
-    ''' <summary>The main form as the start made it, started again if Exit closed it.</summary>
+    ''' <summary>
+    ''' The main form as the start made it. The start runs again on the same thread each time Exit
+    ''' ends it, as Mono's Windows Forms hands asynchronous events to the first such thread.
+    ''' </summary>
     Friend ReadOnly Property Main As frmMain
         Get
-            If form Is Nothing OrElse form.IsDisposed Then
+            If form Is Nothing Then
                 Dim stubs As String = IO.Path.GetFullPath(AppDomain.CurrentDomain.BaseDirectory & "../../../../../stubs")
                 Environment.SetEnvironmentVariable("PATH", stubs & "/bin:" & Environment.GetEnvironmentVariable("PATH"))
-                Dim start As New Thread(Sub() Global.NorroDex.My.MyApplication.Main(New String() {}))
+                Dim start As New Thread(Sub()
+                                            Do
+                                                Global.NorroDex.My.MyApplication.Main(New String() {})
+                                            Loop
+                                        End Sub)
                 start.SetApartmentState(ApartmentState.STA)
                 start.IsBackground = True
                 start.Start()
+            End If
+            If form Is Nothing OrElse form.IsDisposed Then
                 WaitFor(Function() Application.OpenForms.OfType(Of frmMain)().Any(Function(f) f.NotifyIcon1.Text = "NorroDex"))
                 form = Application.OpenForms.OfType(Of frmMain)().First()
             End If
