@@ -23,9 +23,7 @@ Public Class DriveTests
         Assert.Matches("^[\d.]+GB$", Ui(Function() Main.LabelX11.Text))
         Assert.Equal(root.DriveFormat, Ui(Function() Main.LabelX14.Text))
         Assert.True(Ui(Function() Main.PictureBox3.Visible))
-        For tick = 1 To 80
-            Fire("DITIME_Tick")
-        Next
+        Tick("DITIME_Tick", 80)
         Assert.False(Ui(Function() Main.PictureBox3.Visible Or Main.DITIME.Enabled))
     End Sub
 

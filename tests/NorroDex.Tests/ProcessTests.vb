@@ -65,9 +65,7 @@ Public Class ProcessTests
         Assert.DoesNotContain("no-such-program-norrodex", Ui(Function() Main.ComboBoxEx1.Items.Cast(Of String)().ToList()))
         Assert.DoesNotContain("no-such-program-norrodex", Settings.procCache.Cast(Of String)())
         Assert.True(Ui(Function() Main.PictureBox2.Visible))
-        For tick = 1 To 80
-            Fire("Timer3_Tick")
-        Next
+        Tick("Timer3_Tick", 80)
         Assert.False(Ui(Function() Main.PictureBox2.Visible Or Main.STAT.Enabled))
     End Sub
 
@@ -84,9 +82,7 @@ Public Class ProcessTests
             Assert.Equal("Last Entered: None", Ui(Function() Main.LabelX3.Text))
         Next
         Assert.True(Ui(Function() Main.LabelX6.Visible))
-        For tick = 1 To 20
-            Fire("procCacheClear_Tick")
-        Next
+        Tick("procCacheClear_Tick", 20)
         Assert.False(Ui(Function() Main.LabelX6.Visible Or Main.procCacheClear.Enabled))
         Ui(Sub() Main.ComboBoxEx1.Text = "typed")
         Fire("ClearToolStripMenuItem_Click")

@@ -56,6 +56,13 @@ Friend Module Program
         Main.Invoke(work)
     End Sub
 
+    ''' <summary>Calls a timer's tick handler as many times as the timer would tick.</summary>
+    Friend Sub Tick(handler As String, times As Integer)
+        For count = 1 To times
+            Fire(handler)
+        Next
+    End Sub
+
     ''' <summary>Shows the main form on one of its tabs, as a user sees it.</summary>
     Friend Sub ShowTab(tab As Func(Of DevComponents.DotNetBar.SuperTabItem))
         Ui(Sub()
