@@ -18,7 +18,7 @@ Partial Class frmsReview
         Me.TextBoxX1.Name = "TextBoxX1"
         Me.TextBoxX1.ReadOnly = True
         Me.TextBoxX1.Size = New System.Drawing.Size(400, 150)
-        Me.TextBoxX1.TabIndex = 0
+        Me.TextBoxX1.TabIndex = 1
         '
         'ButtonX1
         '
@@ -28,7 +28,7 @@ Partial Class frmsReview
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(75, 23)
         Me.ButtonX1.Style = DevComponents.DotNetBar.eDotNetBarStyle.Metro
-        Me.ButtonX1.TabIndex = 1
+        Me.ButtonX1.TabIndex = 0
         Me.ButtonX1.Text = "Close"
         '
         'frmsReview
