@@ -24,13 +24,15 @@ Namespace DevComponents.DotNetBar
 
         Public ReadOnly Property BackgroundStyle As New ElementStyle
 
+        Private Shared ReadOnly alignments As ContentAlignment() = {ContentAlignment.MiddleLeft, ContentAlignment.MiddleCenter, ContentAlignment.MiddleRight}
+
         ''' <summary>Left, centre or right, as the label's text lines up.</summary>
         Public Property TextAlignment As StringAlignment
             Get
-                Return CType(Array.IndexOf({ContentAlignment.MiddleLeft, ContentAlignment.MiddleCenter, ContentAlignment.MiddleRight}, TextAlign), StringAlignment)
+                Return CType(Array.IndexOf(alignments, TextAlign), StringAlignment)
             End Get
             Set(value As StringAlignment)
-                TextAlign = {ContentAlignment.MiddleLeft, ContentAlignment.MiddleCenter, ContentAlignment.MiddleRight}(value)
+                TextAlign = alignments(value)
             End Set
         End Property
 
