@@ -26,8 +26,8 @@ Public Class ProcessTests
             Ui(Sub()
                    prefs.CheckBoxX1.Checked = byHand
                    prefs.IntegerInput1.Value = 3
-                   prefs.ButtonX1.PerformClick()
                End Sub)
+            CloseDialog(prefs, prefs.ButtonX1)
             Fire("Timer1_Tick")
             Assert.Equal(Not byHand, Settings.procmautou)
             Assert.Equal(Not byHand, Ui(Function() Main.Timer3.Enabled))

@@ -8,7 +8,14 @@ Imports System.Threading
 ''' </summary>
 Friend Module Program
 
+    Private start As Thread
     Private form As frmMain
+    ''' <summary>
+    ''' The program's visible forms as its thread last saw them when it was idle. Mono runs queued
+    ''' calls while it is still showing a form, so a form is ready for a test only once it stands
+    ''' here; and Application.OpenForms is read on the program's thread alone.
+    ''' </summary>
+    Private shown As Form() = {}
 
     ''' <summary>
     ''' The main form as the start made it. The start runs again on the same thread each time Exit
@@ -16,21 +23,24 @@ Friend Module Program
     ''' </summary>
     Friend ReadOnly Property Main As frmMain
         Get
-            If form Is Nothing Then
+            If start Is Nothing Then
                 Dim stubs As String = IO.Path.GetFullPath(AppDomain.CurrentDomain.BaseDirectory & "../../../../../stubs")
                 Environment.SetEnvironmentVariable("PATH", stubs & "/bin:" & Environment.GetEnvironmentVariable("PATH"))
-                Dim start As New Thread(Sub()
-                                            Do
-                                                Global.NorroDex.My.MyApplication.Main(New String() {})
-                                            Loop
-                                        End Sub)
+                start = New Thread(Sub()
+                                       AddHandler Application.Idle, Sub() shown = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToArray()
+                                       Do
+                                           Global.NorroDex.My.MyApplication.Main(New String() {})
+                                       Loop
+                                   End Sub)
                 start.SetApartmentState(ApartmentState.STA)
                 start.IsBackground = True
                 start.Start()
             End If
             If form Is Nothing OrElse form.IsDisposed Then
-                WaitFor(Function() Application.OpenForms.OfType(Of frmMain)().Any(Function(f) f.NotifyIcon1.Text = "NorroDex"))
-                form = Application.OpenForms.OfType(Of frmMain)().First()
+                WaitFor(Function()
+                            form = shown.OfType(Of frmMain)().FirstOrDefault(Function(f) Not f.IsDisposed AndAlso f.NotifyIcon1.Text = "NorroDex")
+                            Return form IsNot Nothing
+                        End Function)
             End If
             Return form
         End Get
@@ -80,11 +90,22 @@ Friend Module Program
 
     ''' <summary>Calls a handler that shows a dialog and waits for the dialog.</summary>
     Friend Function OpenDialog(Of T As Form)(handler As String) As T
-        Main.BeginInvoke(Sub() Fire(handler))
-        Dim shown As Func(Of T, Boolean) = Function(f) f IsNot form AndAlso f.Visible
-        WaitFor(Function() Ui(Function() Application.OpenForms.OfType(Of T)().Any(shown)))
-        Return Ui(Function() Application.OpenForms.OfType(Of T)().Last(shown))
+        Dim window As frmMain = Main
+        shown = {}
+        window.BeginInvoke(Sub() Fire(handler))
+        Dim dialog As T = Nothing
+        WaitFor(Function()
+                    dialog = shown.OfType(Of T)().LastOrDefault(Function(f) f IsNot window)
+                    Return dialog IsNot Nothing
+                End Function)
+        Return dialog
     End Function
+
+    ''' <summary>Clicks a dialog's button and waits until its ShowDialog has returned.</summary>
+    Friend Sub CloseDialog(dialog As Form, button As IButtonControl)
+        Ui(Sub() button.PerformClick())
+        WaitFor(Function() Not Ui(Function() dialog.Modal))
+    End Sub
 
     Friend Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30)
         Dim limit As Date = Now.AddSeconds(seconds)

@@ -23,8 +23,8 @@ Public Class ShutdownTests
         Assert.Equal("Set", Ui(Function() Main.ButtonX6.Text))
         IO.File.Delete(log)
         Fire("nbtnYes_Click", target:=notif)
-        WaitFor(Function() IO.File.Exists(log) AndAlso IO.File.ReadAllText(log).Contains("shutdown -s -f -t 00"))
-        Assert.Contains("taskkill /F /IM explorer.exe", IO.File.ReadAllText(log))
+        ' Shell starts both commands without waiting, so their lines reach the log in either order.
+        WaitFor(Function() IO.File.Exists(log) AndAlso {"taskkill /F /IM explorer.exe", "shutdown -s -f -t 00"}.All(Function(line) IO.File.ReadAllText(log).Contains(line)))
         Assert.True(Settings.EX)
     End Sub
 

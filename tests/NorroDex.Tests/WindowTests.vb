@@ -28,8 +28,8 @@ Public Class WindowTests
         Assert.Contains("Computer Name: " & Environment.MachineName, text)
         Assert.Contains("Processors: " & Environment.ProcessorCount, text)
         Assert.Contains("Logical Drives: " & String.Join(", ", IO.Directory.GetLogicalDrives()), text)
-        Ui(Sub() review.ButtonX1.PerformClick())
-        WaitFor(Function() Not Ui(Function() review.Visible))
+        CloseDialog(review, review.ButtonX1)
+        Assert.False(Ui(Function() review.Visible))
     End Sub
 
 End Class
