@@ -9,6 +9,7 @@ Imports System.Threading
 Friend Module Program
 
     Private start As Thread
+    Private ending As Boolean
     Private form As frmMain
     ''' <summary>
     ''' The program's visible forms as its thread last saw them when it was idle. Mono runs queued
@@ -30,11 +31,18 @@ Friend Module Program
                                        AddHandler Application.Idle, Sub() shown = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToArray()
                                        Do
                                            Global.NorroDex.My.MyApplication.Main(New String() {})
-                                       Loop
+                                       Loop Until ending
                                    End Sub)
                 start.SetApartmentState(ApartmentState.STA)
                 start.IsBackground = True
                 start.Start()
+                ' The test host aborts the thread when the tests end. Were it saving My.Settings then,
+                ' Mono would leave user.config empty, and every later start would fail to load it.
+                AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                                     ending = True
+                                                                     Restart()
+                                                                     WaitFor(Function() Not start.IsAlive)
+                                                                 End Sub
             End If
             If form Is Nothing OrElse form.IsDisposed Then
                 WaitFor(Function()
