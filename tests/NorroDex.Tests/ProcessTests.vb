@@ -29,23 +29,25 @@ Public Class ProcessTests
                End Sub)
             CloseDialog(prefs, prefs.ButtonX1)
             Fire("Timer1_Tick")
-            Assert.Equal(Not byHand, Settings.procmautou)
+            Assert.Equal(Not byHand, Ui(Function() Settings.procmautou))
             Assert.Equal(Not byHand, Ui(Function() Main.Timer3.Enabled))
             Assert.Equal("3", Ui(Function() Main.Label7.Text))
         Next
-        Settings.procmautou = True
-        Settings.procmautoum = 1
+        Ui(Sub()
+               Settings.procmautou = True
+               Settings.procmautoum = 1
+           End Sub)
     End Sub
 
     <Fact>
     Public Sub AutomaticRefreshWaitsForTheMinutes()
         Ui(Sub() Main.Label7.Text = "3")
         For Each minutes As Integer In {1, 3}
-            Settings.BeginTime = Now.AddMinutes(-minutes)
+            Ui(Sub() Settings.BeginTime = Now.AddMinutes(-minutes))
             Fire("Timer3_Tick_1")
             Assert.Equal(minutes = 3, Ui(Function() Main.Timer2.Enabled))
         Next
-        Assert.True(Now.Subtract(Settings.BeginTime).TotalSeconds < 5)
+        Assert.True(Now.Subtract(Ui(Function() Settings.BeginTime)).TotalSeconds < 5)
         Ui(Sub() Main.Label7.Text = Settings.procmautoum)
     End Sub
 
@@ -56,14 +58,14 @@ Public Class ProcessTests
             Fire("ComboBoxEx1_KeyDown", Enter)
         Next
         Assert.Equal(1, Ui(Function() Main.ComboBoxEx1.Items.Cast(Of String)().Count(Function(i) i = "true")))
-        Assert.Contains("true", Settings.procCache.Cast(Of String)())
+        Assert.Contains("true", Ui(Function() Settings.procCache.Cast(Of String)().ToList()))
         Assert.Equal("Last Entered: true", Ui(Function() Main.LabelX3.Text))
         Assert.Equal("", Ui(Function() Main.ComboBoxEx1.Text))
 
         Ui(Sub() Main.ComboBoxEx1.Text = "no-such-program-norrodex")
         Fire("ComboBoxEx1_KeyDown", Enter)
         Assert.DoesNotContain("no-such-program-norrodex", Ui(Function() Main.ComboBoxEx1.Items.Cast(Of String)().ToList()))
-        Assert.DoesNotContain("no-such-program-norrodex", Settings.procCache.Cast(Of String)())
+        Assert.DoesNotContain("no-such-program-norrodex", Ui(Function() Settings.procCache.Cast(Of String)().ToList()))
         Assert.True(Ui(Function() Main.PictureBox2.Visible))
         Tick("Timer3_Tick", 80)
         Assert.False(Ui(Function() Main.PictureBox2.Visible Or Main.STAT.Enabled))
@@ -78,7 +80,7 @@ Public Class ProcessTests
                End Sub)
             Fire(handler)
             Assert.Equal(0, Ui(Function() Main.ComboBoxEx1.Items.Count))
-            Assert.Equal(0, Settings.procCache.Count)
+            Assert.Equal(0, Ui(Function() Settings.procCache.Count))
             Assert.Equal("Last Entered: None", Ui(Function() Main.LabelX3.Text))
         Next
         Assert.True(Ui(Function() Main.LabelX6.Visible))

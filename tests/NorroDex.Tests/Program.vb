@@ -62,7 +62,10 @@ Friend Module Program
         End If
     End Sub
 
-    ''' <summary>The program's own settings.</summary>
+    ''' <summary>
+    ''' The program's own settings. Its timers save and reload them on its thread, so tests read and
+    ''' set them there too.
+    ''' </summary>
     Friend ReadOnly Property Settings As Global.NorroDex.My.MySettings = Global.NorroDex.My.MySettings.Default
 
     ''' <summary>Runs a step on the form's thread and returns what it gives.</summary>

@@ -25,7 +25,7 @@ Public Class ShutdownTests
         Fire("nbtnYes_Click", target:=notif)
         ' Shell starts both commands without waiting, so their lines reach the log in either order.
         WaitFor(Function() IO.File.Exists(log) AndAlso {"taskkill /F /IM explorer.exe", "shutdown -s -f -t 00"}.All(Function(line) IO.File.ReadAllText(log).Contains(line)))
-        Assert.True(Settings.EX)
+        Assert.True(Ui(Function() Settings.EX))
     End Sub
 
     <Fact>

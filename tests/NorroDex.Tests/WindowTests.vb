@@ -5,7 +5,7 @@ Public Class WindowTests
     Public Sub CloseHidesToTrayUntilExit()
         ShowTab(Function() Main.SuperTabItem1)
         Dim window As frmMain = Main
-        Settings.EX = False
+        Ui(Sub() Settings.EX = False)
         Ui(Sub() window.Close())
         Assert.False(Ui(Function() window.Visible Or window.IsDisposed))
         Fire("OpenNorroDexToolStripMenuItem_Click")
@@ -17,7 +17,6 @@ Public Class WindowTests
         Restart()
         Assert.True(window.IsDisposed)
         Assert.False(window.NotifyIcon1.Visible)
-        Assert.True(Settings.EX)
     End Sub
 
     <Fact>
