@@ -180,13 +180,18 @@ Partial Public Class frmMain
         Dim cp = Process.GetProcesses(My.Computer.Name)
         For index = 0 To cp.Length - 1
             Process1 = cp(index)
-            ListView1.Items.Add(Process1.ProcessName)
-            ' The column shows private memory in KB with thousands separators. For example,
-            ' 5,242,880 bytes is shown as "5,120".
-            ListView1.Items(counter).SubItems.Add(FormatNumber(Math.Round(Process1.PrivateMemorySize64 / 1024), 0))
-            ListView1.Items(counter).SubItems.Add(Process1.Responding)
-            ListView1.Items(counter).SubItems.Add(Process1.MachineName)
-            counter += 1
+            Try
+                ListView1.Items.Add(Process1.ProcessName)
+                ' The column shows private memory in KB with thousands separators. For example,
+                ' 5,242,880 bytes is shown as "5,120".
+                ListView1.Items(counter).SubItems.Add(FormatNumber(Math.Round(Process1.PrivateMemorySize64 / 1024), 0))
+                ListView1.Items(counter).SubItems.Add(Process1.Responding)
+                ListView1.Items(counter).SubItems.Add(Process1.MachineName)
+                counter += 1
+            Catch ex As InvalidOperationException
+                ' A process that ends while its row is read is left out, not half listed.
+                If ListView1.Items.Count > counter Then ListView1.Items.RemoveAt(counter)
+            End Try
         Next
         LabelItem1.Text = "Process Count: " & ListView1.Items.Count
         ListView1.EndUpdate()
