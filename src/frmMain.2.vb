@@ -180,18 +180,20 @@ Partial Public Class frmMain
         Dim cp = Process.GetProcesses(My.Computer.Name)
         For index = 0 To cp.Length - 1
             Process1 = cp(index)
+            Dim name As String
             Try
-                ListView1.Items.Add(Process1.ProcessName)
-                ' The column shows private memory in KB with thousands separators. For example,
-                ' 5,242,880 bytes is shown as "5,120".
-                ListView1.Items(counter).SubItems.Add(FormatNumber(Math.Round(Process1.PrivateMemorySize64 / 1024), 0))
-                ListView1.Items(counter).SubItems.Add(Process1.Responding)
-                ListView1.Items(counter).SubItems.Add(Process1.MachineName)
-                counter += 1
+                name = Process1.ProcessName
             Catch ex As InvalidOperationException
-                ' A process that ends while its row is read is left out, not half listed.
-                If ListView1.Items.Count > counter Then ListView1.Items.RemoveAt(counter)
+                ' The process has ended since the list was taken; it is left out.
+                Continue For
             End Try
+            ListView1.Items.Add(name)
+            ' The column shows private memory in KB with thousands separators. For example,
+            ' 5,242,880 bytes is shown as "5,120".
+            ListView1.Items(counter).SubItems.Add(FormatNumber(Math.Round(Process1.PrivateMemorySize64 / 1024), 0))
+            ListView1.Items(counter).SubItems.Add(Process1.Responding)
+            ListView1.Items(counter).SubItems.Add(Process1.MachineName)
+            counter += 1
         Next
         LabelItem1.Text = "Process Count: " & ListView1.Items.Count
         ListView1.EndUpdate()
