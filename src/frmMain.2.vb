@@ -8,11 +8,12 @@ Partial Public Class frmMain
 
 #Region "Form Events"
     ''' <summary>
-    ''' EX is False unless Exit set it, so closing the window only hides it to the tray. Loading
-    ''' resets EX to False, so every run starts in hide-on-close mode.
+    ''' EX is False unless Exit set it, so closing the window by hand only hides it to the tray;
+    ''' a close for any other reason, such as logoff or shutdown, goes through. Loading resets EX
+    ''' to False, so every run starts in hide-on-close mode.
     ''' </summary>
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If My.Settings.EX = False Then
+        If My.Settings.EX = False And e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             Me.Hide()
         Else
@@ -128,8 +129,9 @@ Partial Public Class frmMain
             Me.Cursor = System.Windows.Forms.Cursors.Default
         Catch ex As Exception
             ' Close raises FormClosing, so unless EX is already True the form is only hidden. If
-            ' loading fails before the end, the tray menu stays disabled and the text stays
-            ' "Loading NorroDex...".
+            ' loading fails before the end, the tray's text stays "Loading NorroDex...", and its
+            ' menu is enabled here so that the program can still be opened or ended.
+            ContextMenuStrip1.Enabled = True
             Me.Close()
             MessageBox.Show("An Error Occured While Loading NorroDex. " & vbNewLine & "Detailed Description: " & ex.ToString, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -143,7 +145,7 @@ Partial Public Class frmMain
 
     Private Sub ButtonItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         For Each Proc As System.Windows.Forms.ListViewItem In ListView1.SelectedItems
-            Process.GetProcessById(CInt(Proc.SubItems(3).Text)).Kill()
+            Process.GetProcessById(CInt(Proc.Tag)).Kill()
             Timer2.Start()
         Next
     End Sub
@@ -193,6 +195,7 @@ Partial Public Class frmMain
             ListView1.Items(counter).SubItems.Add(FormatNumber(Math.Round(Process1.PrivateMemorySize64 / 1024), 0))
             ListView1.Items(counter).SubItems.Add(Process1.Responding)
             ListView1.Items(counter).SubItems.Add(Process1.MachineName)
+            ListView1.Items(counter).Tag = Process1.Id
             counter += 1
         Next
         LabelItem1.Text = "Process Count: " & ListView1.Items.Count
@@ -261,6 +264,7 @@ Partial Public Class frmMain
                 ' This also clears the current selection.
                 ComboBoxEx2.Items.Clear()
                 ComboBoxEx2.Items.AddRange(Directory.GetLogicalDrives())
+                Label4.Text = "0000"
                 DITIME.Start()
                 ' Suppressing the key keeps Enter from passing on to the combo box.
                 e.SuppressKeyPress = True
@@ -275,6 +279,7 @@ Partial Public Class frmMain
                 LabelX15.Visible = False
                 PictureBox3.Image = My.Resources.NorroDex_X_Icon
                 PictureBox3.Visible = True
+                Label4.Text = "0000"
                 DITIME.Start()
                 e.SuppressKeyPress = True
             End Try

@@ -132,6 +132,15 @@ Partial Public Class frmMain
         End If
         SuperTabControl1.SelectedTab = SuperTabItem5
         Me.Show()
+        If e.Cancelled Or e.Error IsNot Nothing Then
+            ' A failed or cancelled download leaves no installer to offer.
+            ButtonX2.Text = " Ok "
+            ButtonX2.Visible = True
+            ButtonX7.Visible = False
+            subStatus.Text = ""
+            status.Text = "A Problem Occured"
+            Exit Sub
+        End If
         subStatus.Text = "Would you like to close and install new version?"
         status.Text = "Download Completed"
 

@@ -20,6 +20,18 @@ Public Class ProcessTests
     End Sub
 
     <Fact>
+    Public Sub EndingSelectedProcessStopsIt()
+        Dim program As String = IO.Path.Combine(IO.Path.GetTempPath(), "norrodex-end")
+        IO.File.Copy("/bin/sleep", program, True)
+        Dim child As Process = Process.Start(program, "60")
+        Fire("ButtonItem4_Click")
+        WaitFor(Function() Ui(Function() Not Main.Timer2.Enabled))
+        Ui(Sub() Main.ListView1.Items.Cast(Of ListViewItem)().First(Function(r) r.Text = "norrodex-end").Selected = True)
+        Fire("ButtonItem3_Click")
+        Assert.True(child.WaitForExit(10000))
+    End Sub
+
+    <Fact>
     Public Sub PreferencesTurnAutomaticRefreshOnAndOff()
         For Each byHand As Boolean In {False, True}
             Dim prefs As frmPrefs = OpenDialog(Of frmPrefs)("ButtonItem1_Click")

@@ -57,6 +57,18 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
+    Public Sub FailedDownloadShowsProblem()
+        IO.File.WriteAllText(IO.Path.Combine(folder, "ProStartVersion.txt"), "5.2.0")
+        IO.File.Delete(IO.Path.Combine(folder, "ProStartInstaller.msi"))
+        Press("Begin")
+        Press("Download")
+        Press("Ok")
+        WaitFor(Function() Ui(Function() Main.ButtonX2.Visible))
+        Assert.Equal("A Problem Occured|", Status())
+        Assert.Equal(" Ok ", Ui(Function() Main.ButtonX2.Text))
+    End Sub
+
+    <Fact>
     Public Sub UnreachableServerShowsProblem()
         Dim port As Integer = server.Port
         server.Stop()

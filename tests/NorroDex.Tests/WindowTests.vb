@@ -6,6 +6,9 @@ Public Class WindowTests
         ShowTab(Function() Main.SuperTabItem1)
         Dim window As frmMain = Main
         Ui(Sub() Settings.EX = False)
+        Dim logoff As New FormClosingEventArgs(CloseReason.WindowsShutDown, False)
+        Fire("frmMain_FormClosing", logoff)
+        Assert.False(logoff.Cancel)
         Ui(Sub() window.Close())
         Assert.False(Ui(Function() window.Visible Or window.IsDisposed))
         Fire("OpenNorroDexToolStripMenuItem_Click")
