@@ -136,7 +136,6 @@ Partial Public Class frmMain
             ' A failed or cancelled download leaves no installer to offer.
             ButtonX2.Text = " Ok "
             ButtonX2.Visible = True
-            ButtonX7.Visible = False
             subStatus.Text = ""
             status.Text = "A Problem Occured"
             Exit Sub
