@@ -325,17 +325,17 @@ Partial Public Class frmMain
         End If
         LabelX17.Text = "Usage Level: " & ProgressBarX1.Value.ToString & "%"
 
-        Dim OSM As String = System.Environment.OSVersion.Version.Major.ToString
-        Dim OSmm As String = System.Environment.OSVersion.Version.Minor.ToString
+        Dim OSMajor As String = System.Environment.OSVersion.Version.Major.ToString
+        Dim OSMinor As String = System.Environment.OSVersion.Version.Minor.ToString
 
-        If OSM & "." & OSmm = "6.0" Then
+        If OSMajor & "." & OSMinor = "6.0" Then
             If ProgressBarX2.Value < RAMVistaAnd7 Then
                 ProgressBarX2.Value += 1
             ElseIf ProgressBarX2.Value > RAMVistaAnd7 Then
                 ProgressBarX2.Value -= 1
             End If
             LabelX19.Text = "Usage Level: " & ProgressBarX2.Value.ToString & "%"
-        ElseIf OSM & "." & OSmm = "6.1" Then
+        ElseIf OSMajor & "." & OSMinor = "6.1" Then
             If ProgressBarX2.Value < RAMVistaAnd7 Then
                 ProgressBarX2.Value += 1
             ElseIf ProgressBarX2.Value > RAMVistaAnd7 Then
@@ -400,7 +400,7 @@ Partial Public Class frmMain
             End Try
         End If
     End Sub
-    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles STAT.Tick
+    Private Sub STAT_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles STAT.Tick
         ' This counts in 0.1 steps from "0000", so PictureBox2 hides after 80 ticks. Each launch
         ' resets Label5 before starting STAT, so the countdown always restarts from zero.
         Label5.Text += 0.1

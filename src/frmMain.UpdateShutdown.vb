@@ -4,7 +4,7 @@ Imports System.Net
 Partial Public Class frmMain
     Inherits DevComponents.DotNetBar.Metro.MetroForm
 
-    Private Sub Timer3_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
+    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         Timer3.Interval = 1
         Dim span As TimeSpan
         span = Now.Subtract(My.Settings.BeginTime)
@@ -62,15 +62,15 @@ Partial Public Class frmMain
             If ButtonX2.Text = "Begin" Then
                 status.Text = "Searching For New Version..."
                 ButtonX2.Visible = False
-                Dim bought = CV.DownloadString("http://software.example/ProStartVersion.txt")
-                If bought.Contains("5.1.1") Then
+                Dim latestVersion = CV.DownloadString("http://software.example/ProStartVersion.txt")
+                If latestVersion.Contains("5.1.1") Then
                     status.Text = "Latest Version Installed"
                     ButtonX2.Text = " Ok "
                     ButtonX2.Visible = True
                     Exit Sub
                 Else
                     status.Text = "New Version Available For Download"
-                    subStatus.Text = bought.ToString
+                    subStatus.Text = latestVersion.ToString
                     ButtonX2.Text = "Download"
                     ButtonX2.Visible = True
                 End If
@@ -149,7 +149,7 @@ Partial Public Class frmMain
         ButtonX7.Visible = True
     End Sub
 
-    Private Sub DV_DownloadProgressChanged(ByVal sender As System.Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles DNV.DownloadProgressChanged
+    Private Sub DNV_DownloadProgressChanged(ByVal sender As System.Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles DNV.DownloadProgressChanged
         Try
             CircularProgress1.Value = e.ProgressPercentage.ToString
             status.Text = CircularProgress1.Value.ToString & "% Finished Downloading..."

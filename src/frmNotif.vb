@@ -1,15 +1,15 @@
 Public Class frmNotif
 
     Private Sub frmNotif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim nyPosition As Integer = Screen.PrimaryScreen.WorkingArea.Width
-        Dim nxPosition As Integer = Screen.PrimaryScreen.WorkingArea.Height - Me.Height
+        Dim nxPosition As Integer = Screen.PrimaryScreen.WorkingArea.Width
+        Dim nyPosition As Integer = Screen.PrimaryScreen.WorkingArea.Height - Me.Height
 
         ' Steps the left edge one pixel at a time from the screen's right edge until the form sits
-        ' flush right, with its top nxPosition keeping it on the working area's bottom. Example: a
+        ' flush right, with its top nyPosition keeping it on the working area's bottom. Example: a
         ' 1920-wide working area and a 374-wide form give 374 steps, ending at 1546.
-        While (nyPosition <> Screen.PrimaryScreen.WorkingArea.Width - Me.Width)
-            nyPosition -= 1
-            Me.Location = New Point(nyPosition, nxPosition)
+        While (nxPosition <> Screen.PrimaryScreen.WorkingArea.Width - Me.Width)
+            nxPosition -= 1
+            Me.Location = New Point(nxPosition, nyPosition)
         End While
 
     End Sub

@@ -56,7 +56,7 @@ Public Class ProcessTests
         Ui(Sub() Main.Label7.Text = "3")
         For Each minutes As Integer In {1, 3}
             Ui(Sub() Settings.BeginTime = Now.AddMinutes(-minutes))
-            Fire("Timer3_Tick_1")
+            Fire("Timer3_Tick")
             Assert.Equal(minutes = 3, Ui(Function() Main.Timer2.Enabled))
         Next
         Assert.True(Now.Subtract(Ui(Function() Settings.BeginTime)).TotalSeconds < 5)
@@ -79,7 +79,7 @@ Public Class ProcessTests
         Assert.DoesNotContain("no-such-program-norrodex", Ui(Function() Main.ComboBoxEx1.Items.Cast(Of String)().ToList()))
         Assert.DoesNotContain("no-such-program-norrodex", Ui(Function() Settings.procCache.Cast(Of String)().ToList()))
         Assert.True(Ui(Function() Main.PictureBox2.Visible))
-        Tick("Timer3_Tick", 80)
+        Tick("STAT_Tick", 80)
         Assert.False(Ui(Function() Main.PictureBox2.Visible Or Main.STAT.Enabled))
     End Sub
 
