@@ -175,7 +175,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         ListView1.BeginUpdate()
-        Dim Process1 As New Process()
+        Dim Process1 As Process
         Dim counter As Integer = 0
         ' The list is cleared first, so counter always matches the index of the item just added.
         ListView1.Items.Clear()
@@ -247,8 +247,8 @@ Partial Public Class frmMain
                 LabelX9.Text = "Type: " & clsDriveCheck.DriveType.ToString
                 ' Converting bytes to GB: 53,687,091,200 bytes divided by 1024 three times gives
                 ' 50 GB, shown to three decimals.
-                LabelX11.Text = Math.Round((clsDriveCheck.AvailableFreeSpace.ToString() / 1024 / 1024 / 1024), 3) & "GB"
-                LabelX13.Text = Math.Round((clsDriveCheck.TotalSize.ToString() / 1024 / 1024 / 1024), 3) & "GB"
+                LabelX11.Text = Math.Round((clsDriveCheck.AvailableFreeSpace / 1024 / 1024 / 1024), 3) & "GB"
+                LabelX13.Text = Math.Round((clsDriveCheck.TotalSize / 1024 / 1024 / 1024), 3) & "GB"
                 LabelX14.Text = clsDriveCheck.DriveFormat
                 LabelX8.Visible = True
                 LabelX9.Visible = True
@@ -356,10 +356,8 @@ Partial Public Class frmMain
         Else
             LabelX17.ForeColor = Color.Black
         End If
-        Dim RAMGP As String = ProgressBarX2.Value.ToString
-        ' RAMGP is text, and comparing it with a number makes the comparison numeric. Usage of 65
-        ' percent or more turns the label red, the same rule as the CPU label.
-        If RAMGP >= 65 Then
+        ' Usage of 65 percent or more turns the label red, the same rule as the CPU label.
+        If ProgressBarX2.Value >= 65 Then
             LabelX19.ForeColor = Color.Red
         Else
             LabelX19.ForeColor = Color.Black
@@ -372,12 +370,10 @@ Partial Public Class frmMain
                 Process.Start(ComboBoxEx1.Text)
                 ' The cache and the list are only updated after Process.Start succeeds, and an
                 ' entry already present is never added twice.
-                If My.Settings.procCache.Contains(ComboBoxEx1.Text) Then
-                Else
+                If Not My.Settings.procCache.Contains(ComboBoxEx1.Text) Then
                     My.Settings.procCache.Add(ComboBoxEx1.Text)
                 End If
-                If ComboBoxEx1.Items.Contains(ComboBoxEx1.Text) Then
-                Else
+                If Not ComboBoxEx1.Items.Contains(ComboBoxEx1.Text) Then
                     ComboBoxEx1.Items.Add(ComboBoxEx1.Text)
                 End If
                 My.Settings.le = ComboBoxEx1.Text
@@ -438,7 +434,6 @@ Partial Public Class frmMain
                 PictureBox2.Visible = True
                 STAT.Start()
             End Try
-        Else
         End If
     End Sub
 

@@ -15,7 +15,6 @@ Partial Public Class frmMain
             My.Settings.Save()
             My.Settings.Reload()
             Exit Sub
-        Else
         End If
     End Sub
     Private Sub ButtonItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem1.Click
@@ -70,7 +69,7 @@ Partial Public Class frmMain
                     Exit Sub
                 Else
                     status.Text = "New Version Available For Download"
-                    subStatus.Text = latestVersion.ToString
+                    subStatus.Text = latestVersion
                     ButtonX2.Text = "Download"
                     ButtonX2.Visible = True
                 End If
@@ -98,7 +97,6 @@ Partial Public Class frmMain
                 CircularProgress1.Visible = False
                 subStatus.Text = ""
                 status.Text = "Closing NorroDex..."
-                subStatus.Text = ""
                 System.Diagnostics.Process.Start(filedirText.Text)
                 End
             ElseIf ButtonX2.Text = " Ok " Then
@@ -151,9 +149,9 @@ Partial Public Class frmMain
 
     Private Sub DNV_DownloadProgressChanged(ByVal sender As System.Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles DNV.DownloadProgressChanged
         Try
-            CircularProgress1.Value = e.ProgressPercentage.ToString
+            CircularProgress1.Value = e.ProgressPercentage
             status.Text = CircularProgress1.Value.ToString & "% Finished Downloading..."
-            subStatus.Text = (Math.Round((e.BytesReceived.ToString / 1024 / 1024), 2) & "MB of ") & (Math.Round((e.TotalBytesToReceive.ToString / 1024 / 1024), 2)) & "MB"
+            subStatus.Text = (Math.Round((e.BytesReceived / 1024 / 1024), 2) & "MB of ") & (Math.Round((e.TotalBytesToReceive / 1024 / 1024), 2)) & "MB"
         Catch ex As Exception
             CircularProgress1.Visible = False
             ButtonX2.Visible = True
@@ -178,7 +176,6 @@ Partial Public Class frmMain
                 LabelX26.Text = "0:0:0"
                 IntegerInput1.Visible = False
                 lblTimeCounted.Visible = True
-                LabelX26.Visible = True
                 LabelX26.Visible = True
                 timerTime.Start()
 
@@ -258,8 +255,6 @@ Partial Public Class frmMain
                 frmNotif.ntitleText.Text = "Shutdown Pending"
                 frmNotif.ndescText.Text = "The shutdown timer you set has finished. Would you like to shutdown your computer now?"
                 frmNotif.Show()
-            Else
-
             End If
         Catch ex As Exception
             frmNotif.Visible = False
@@ -272,8 +267,7 @@ Partial Public Class frmMain
             ButtonX5.Enabled = True
             LabelX26.Text = "0:0:0"
             timerTime.Stop()
-            Dim msg As DialogResult
-            msg = MessageBox.Show("A problem occured while proccessing your request. Please try again later.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("A problem occured while proccessing your request. Please try again later.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -293,8 +287,7 @@ Partial Public Class frmMain
             LabelX38.Visible = True
             ButtonX5.Text = "Set"
             ButtonX6.Enabled = True
-            Dim msg As DialogResult
-            msg = MessageBox.Show("A problem occured while proccessing your request. Please try again later.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("A problem occured while proccessing your request. Please try again later.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
